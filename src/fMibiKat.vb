@@ -49,13 +49,14 @@ Partial Public Class fMibiKat
         ' database check, and only then the lists that read from the database.
         KonfigurationsPfadOk()
         If GetConfigFile() = False Then MakeConfigFile()
-        If GetDbFile() = False Then Close()
+        If GetDbFile() = False Then Close() : Exit Sub
         If DbOk() = False Then
             MsgBox("Die von Ihnen gewählte Datenbank" & vbCrLf &
                    sDbFil & vbCrLf &
                    "hat keine gültige MikroBibN Kennung!" &
                    "Das Programm wird abgebrochen!", vbCritical, "Fehler in der Datenbank")
             Close()
+            Exit Sub
         End If
         ListenFuellen()
         VerlagsListeFuellen()
@@ -116,11 +117,8 @@ Partial Public Class fMibiKat
         Dim sNr As String = CStr(i)
         txtBNr.Text = sNr
         Dim dv As DataView = HoleNummern(sNr)
-        ' With no rows the number stays as typed, and the medium-type list is not enabled here.
-        If dv.Count() < 1 Then
-            txtBeilag.Text = "OK:" & sNr & "::"
-            Exit Sub
-        End If
+        ' With no rows at or above it, the number is free and stays as typed, like any other free
+        ' number.
         ' Walks upward while the rows match i, one after another, and stops at the first gap. This
         ' relies on the rows being in ascending BUCHNR order, starting at i. Example: i = 5 and
         ' rows 5, 6, 7, 9 give i = 8. If the first row is 6, i stays 5.

@@ -65,6 +65,34 @@ Public Class DatenbankTests
     End Sub
 
     <Fact>
+    Public Sub GivingUpTheChoiceOfADatabaseClosesTheWindowWithoutFurtherMessages()
+        Using k As New Katalog
+            k.Auswahl.Enqueue(Nothing)
+            k.Antworten.Enqueue(DialogResult.Yes)
+            Dim f = k.Starten(IO.Path.Combine(k.Ordner, "Fehlt", "MikroBibN.accdb"))
+            Assert.StartsWith("Programm beenden?: Wollen Sie das Programm beenden (ja),", k.Meldungen.Single())
+            Assert.False(f.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewCatalogueTakesItsFirstMediumUnderNumber1()
+        Using k As New Katalog
+            Dim f = k.Starten()
+            f.txtBNr.Text = "1"
+            f.cmdINet.Select() : Application.DoEvents()
+            Assert.True(f.lstMedArt.Enabled)
+            Assert.Equal("", f.txtBeilag.Text)
+            f.lstMedArt.SelectedIndex = 0
+            f.lstSys.SelectedIndex = 0
+            f.txtTitel.Text = "Das Bourne Attentat"
+            f.cmdSav.PerformClick()
+            Assert.Empty(k.Meldungen)
+            Assert.Equal("1|1", k.Sql("SELECT BUCHNR||'|'||(BEILAG IS NULL) FROM tBuch;"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TypedNumberInUseIsRefusedWhenTheFieldIsLeft()
         Using k As New Katalog
             BuchAnlegen(k, 2, 5)
