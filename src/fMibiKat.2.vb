@@ -368,6 +368,8 @@ Partial Public Class fMibiKat
             writer.WriteLine("*** Konfigurationsdatei zu MibiKat ***************")
             writer.WriteLine("*** Bitte diese Datei nicht aendern! *************")
             writer.WriteLine("Datenbank = " & sDbFil)
+            writer.WriteLine("InternetSuche = " & sSrcH)
+            writer.WriteLine("InternetMedium = " & sSrcB)
             writer.WriteLine("*** Ende der Konfigurationsdatei *****************")
             writer.Close()
         Catch ex As Exception
@@ -399,11 +401,15 @@ Partial Public Class fMibiKat
                     Dim sKey As String = _
                                Trim(tmp.Substring(0, iPos - 1))
                     tdb = Trim(Mid(tmp, iPos + 1, 255))
-                    ' Only the key "Datenbank" is read. If it appears more than once, the last
-                    ' value wins. sDbFil stays unchanged when the key is missing.
+                    ' If a key appears more than once, the last value wins. A value stays unchanged
+                    ' when its key is missing.
                     If sKey = "Datenbank" Then
                         sDbFil = tdb
                         ix += 1
+                    ElseIf sKey = "InternetSuche" Then
+                        sSrcH = tdb
+                    ElseIf sKey = "InternetMedium" Then
+                        sSrcB = tdb
                     End If
                 End If
             End While

@@ -184,8 +184,6 @@ Partial Public Class fMibiKat
         End If
     End Sub
     Private Sub cmdINet_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdINet.Click
-        Dim sSrcH As String = "http://www.biblio.at/literatur/rezensionen/opac.html?action=search&isbn="
-        Dim sSrcB As String = "https://www.biblio.at/rezonline/ajax.php?action=mab2&medid="
         Dim sIsbn As String = ""
         Dim sUrl As String = ""
         Dim iPos0 As Integer = 0

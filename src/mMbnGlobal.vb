@@ -19,6 +19,9 @@ Module mMbnGlobal
     Public sCfgFil As String
     Public sDbFil As String
     Public sDbTyp As String
+    ' Adressen der ISBN-Suche (Suchseite, Mediendatensatz)
+    Public sSrcH As String
+    Public sSrcB As String
 
     Public dHeute As Date
 
@@ -27,6 +30,8 @@ Module mMbnGlobal
         ' The database path is always the .accdb name in the Data subfolder of the program folder.
         ' DBNAMEa is not used here.
         sDbFil = My.Application.Info.DirectoryPath & "\" & "Data\" & DBNAMEn
+        sSrcH = "http://www.biblio.at/literatur/rezensionen/opac.html?action=search&isbn="
+        sSrcB = "https://www.biblio.at/rezonline/ajax.php?action=mab2&medid="
 
         ' This is the date at the time of the call and does not change after midnight.
         dHeute = Today

@@ -32,10 +32,11 @@ Public Class Katalog
         End Using
     End Function
 
-    ''' <summary>Points MibiKat.cfg at the catalogue, or at sDatenbank, and opens the window.</summary>
-    Public Function Starten(Optional ByVal sDatenbank As String = Nothing) As MibiKat.fMibiKat
+    ''' <summary>Points MibiKat.cfg at the catalogue, or at sDatenbank, adds the lines sKonf
+    ''' and opens the window.</summary>
+    Public Function Starten(Optional ByVal sDatenbank As String = Nothing, Optional ByVal sKonf As String = "") As MibiKat.fMibiKat
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(KonfDatei))
-        IO.File.WriteAllText(KonfDatei, "Datenbank = " & If(sDatenbank, Datei) & vbCrLf)
+        IO.File.WriteAllText(KonfDatei, "Datenbank = " & If(sDatenbank, Datei) & vbCrLf & sKonf)
         Fenster = New MibiKat.fMibiKat
         Fenster.Show()
         Application.DoEvents()
