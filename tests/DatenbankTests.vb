@@ -7,10 +7,15 @@ Public Class DatenbankTests
         Next
     End Sub
 
-    ''' <summary>Chooses the number and the media type and fills the fields that a save needs.</summary>
+    ''' <summary>Chooses the number with "nächste freie Nummer", then as Ausfuellen.</summary>
     Private Shared Sub Erfassen(ByVal f As MibiKat.fMibiKat, ByVal sNr As String)
         f.txtBNr.Text = sNr
         f.cmdNext.PerformClick()
+        Ausfuellen(f)
+    End Sub
+
+    ''' <summary>Chooses the media type and fills the other fields that a save needs.</summary>
+    Private Shared Sub Ausfuellen(ByVal f As MibiKat.fMibiKat)
         f.lstMedArt.SelectedIndex = 0
         f.lstSys.SelectedIndex = 0
         f.txtTitel.Text = "Das Bourne Attentat"
@@ -83,9 +88,7 @@ Public Class DatenbankTests
             f.cmdINet.Select() : Application.DoEvents()
             Assert.True(f.lstMedArt.Enabled)
             Assert.Equal("", f.txtBeilag.Text)
-            f.lstMedArt.SelectedIndex = 0
-            f.lstSys.SelectedIndex = 0
-            f.txtTitel.Text = "Das Bourne Attentat"
+            Ausfuellen(f)
             f.cmdSav.PerformClick()
             Assert.Empty(k.Meldungen)
             Assert.Equal("1|1", k.Sql("SELECT BUCHNR||'|'||(BEILAG IS NULL) FROM tBuch;"))
@@ -228,14 +231,17 @@ Public Class DatenbankTests
             Dim f = k.Starten()
             f.cmdLast.PerformClick()
             f.lstMedArt.SelectedIndex = 0
-            Dim aKette As Control() = {f.lstMedArt, f.txtIsbn, f.lstSys, f.txtPlatz, f.txtWabu, f.txtTitel, f.txtTitel2, f.txtReihe,
-                f.txtBand, f.txtUReihe, f.lstAutor, f.lstAutor2, f.lstAutor3, f.txtPers1, f.txtPers2, f.txtPers3, f.cmdVA}
-            For i As Integer = 0 To aKette.Length - 2
-                aKette(i).Select()
-                Katalog.Taste(aKette(i), Keys.Enter)
-                Assert.Same(aKette(i + 1), f.ActiveControl)
-                If i < aKette.Length - 2 Then Assert.Equal(Color.FromArgb(255, 255, 192), aKette(i + 1).BackColor)
-                Assert.Equal(Color.FromArgb(244, 244, 144), aKette(i).BackColor)
+            For Each aKette As Control() In {
+                    New Control() {f.lstMedArt, f.txtIsbn, f.lstSys, f.txtPlatz, f.txtWabu, f.txtTitel, f.txtTitel2, f.txtReihe,
+                        f.txtBand, f.txtUReihe, f.lstAutor, f.lstAutor2, f.lstAutor3, f.txtPers1, f.txtPers2, f.txtPers3, f.cmdVA},
+                    New Control() {f.txtVerf, f.txtUmfang, f.lstVerlag, f.txtBeilag, f.txtAufl, f.txtEJahr, f.txtBem, f.txtSchlW, f.txtAnot, f.cmdSav}}
+                For i As Integer = 0 To aKette.Length - 2
+                    aKette(i).Select()
+                    Katalog.Taste(aKette(i), Keys.Enter)
+                    Assert.Same(aKette(i + 1), f.ActiveControl)
+                    If i < aKette.Length - 2 Then Assert.Equal(Color.FromArgb(255, 255, 192), aKette(i + 1).BackColor)
+                    Assert.Equal(Color.FromArgb(244, 244, 144), aKette(i).BackColor)
+                Next
             Next
         End Using
     End Sub
