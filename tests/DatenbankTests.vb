@@ -66,6 +66,7 @@ Public Class DatenbankTests
             Assert.StartsWith("Fehler in der Datenbank: ", k.Meldungen(1))
             Assert.Equal(2, k.Meldungen.Count)
             Assert.False(f.Visible)
+            Assert.Empty(f.lstMedArt.Items)
         End Using
     End Sub
 
@@ -249,7 +250,7 @@ Public Class DatenbankTests
     <Fact>
     Public Sub LeavingAsksWhenSomethingWasEnteredAndWritesTheConfiguration()
         Using k As New Katalog
-            Dim f = k.Starten()
+            Dim f = k.Starten(sKonf:="InternetSuche = http://127.0.0.1:1/s" & vbCrLf & "InternetMedium = http://127.0.0.1:1/m" & vbCrLf)
             Katalog.Taste(f.txtBNr, Keys.D1)
             k.Antworten.Enqueue(DialogResult.No)
             f.cmdRetM.PerformClick()
@@ -259,7 +260,8 @@ Public Class DatenbankTests
             k.Antworten.Enqueue(DialogResult.Yes)
             f.cmdRetM.PerformClick()
             Assert.False(f.Visible)
-            Assert.Equal("Datenbank = " & k.Datei, IO.File.ReadAllLines(Katalog.KonfDatei)(2))
+            Assert.Equal({"Datenbank = " & k.Datei, "InternetSuche = http://127.0.0.1:1/s", "InternetMedium = http://127.0.0.1:1/m"},
+                         IO.File.ReadAllLines(Katalog.KonfDatei).Skip(2).Take(3))
         End Using
     End Sub
 

@@ -75,7 +75,6 @@ Public Class Katalog
     Public Sub Dispose() Implements IDisposable.Dispose
         If Fenster IsNot Nothing AndAlso Not Fenster.IsDisposed Then Fenster.Dispose()
         tmrBox.Dispose()
-        SqliteConnection.ClearAllPools()
         IO.Directory.Delete(Ordner, True)
     End Sub
 

@@ -40,7 +40,6 @@ Namespace Global.System.Data.OleDb
             If Not Global.System.IO.File.Exists(sFil) Then
                 Throw New Global.System.IO.FileNotFoundException("Die Datenbank " & sFil & " wurde nicht gefunden.", sFil)
             End If
-            Close()
             Sqlite = New SqliteConnection("Data Source=" & sFil)
             Sqlite.Open()
         End Sub
