@@ -260,10 +260,10 @@ Partial Public Class fMibiKat
     ''' cmdLast do that.
     ''' </summary>
     Private Sub MedienFelderLeeren()
-        lstMedArt.Text = "" : txtZudat.Text = "" : txtIsbn.Text = "" : lstSys.Text = "" : txtPlatz.Text = "" : txtWabu.Text = ""
+        lstMedArt.Text = Nothing : txtZudat.Text = "" : txtIsbn.Text = "" : lstSys.Text = Nothing : txtPlatz.Text = "" : txtWabu.Text = ""
         txtTitel.Text = "" : txtTitel2.Text = "" : txtReihe.Text = "" : txtBand.Text = "" : txtUReihe.Text = ""
-        lstAutor.Text = "" : lstAutor2.Text = "" : lstAutor3.Text = "" : txtPers1.Text = "" : txtPers2.Text = "" : txtPers3.Text = ""
-        txtVerf.Text = "" : txtUmfang.Text = "" : lstVerlag.Text = "" : txtBeilag.Text = "" : txtAufl.Text = "" : txtEJahr.Text = ""
+        lstAutor.Text = Nothing : lstAutor2.Text = Nothing : lstAutor3.Text = Nothing : txtPers1.Text = "" : txtPers2.Text = "" : txtPers3.Text = ""
+        txtVerf.Text = "" : txtUmfang.Text = "" : lstVerlag.Text = Nothing : txtBeilag.Text = "" : txtAufl.Text = "" : txtEJahr.Text = ""
         txtBem.Text = "" : txtSchlW.Text = "" : txtAnot.Text = ""
     End Sub
     ''' <summary>

@@ -193,6 +193,24 @@ Public Class DatenbankTests
     End Sub
 
     <Fact>
+    Public Sub TheNextMediumTakesTheSameEntriesFromTheLists()
+        Using k As New Katalog
+            k.Sql("INSERT INTO tAutor (AUTOR) VALUES ('Müller, Hans');")
+            k.Sql("INSERT INTO tBuch (BUCHNR, SYS, TITEL, VERLAG, VERLORT) VALUES (1, 'R', 'A', 'Beltz', 'Weinheim');")
+            Dim f = k.Starten()
+            For Each sTitel In {"B", "C"}
+                f.cmdLast.PerformClick()
+                Ausfuellen(f)
+                f.txtTitel.Text = sTitel : f.lstAutor.SelectedIndex = 0 : f.lstVerlag.SelectedIndex = 0
+                f.cmdSav.PerformClick()
+            Next
+            Assert.Empty(k.Meldungen)
+            Assert.Equal("2|BI|Müller, Hans|Beltz|3|BI|Müller, Hans|Beltz",
+                k.Sql("SELECT group_concat(BUCHNR||'|'||SYS||'|'||AUTOR||'|'||VERLAG, '|') FROM tBuch WHERE BUCHNR > 1;"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TitleAlreadyInTheCatalogueAsksFirst()
         Using k As New Katalog
             k.Sql("INSERT INTO tBuch (BUCHNR, SYS, TITEL) VALUES (1, 'R', 'Das Bourne Attentat');")
