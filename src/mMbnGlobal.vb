@@ -143,7 +143,7 @@ Module mMbnGlobal
         ' sT is "3123456", so its last digit 6 takes Left(sT, 6) = 312345.
         If iLen = nLBc Then
             sT = Left(sBC, iLen - 1)
-            nL = Left(sT, 1)
+            Int32.TryParse(Left(sT, 1), nL)
             If nL > 0 Then
                 Int32.TryParse(Right(sT, 1), nL)
                 Int32.TryParse(Left(sT, nL), nBC)

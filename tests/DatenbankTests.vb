@@ -125,6 +125,9 @@ Public Class DatenbankTests
             f.txtBNr.Text = "4"
             f.cmdNext.PerformClick()
             Assert.Equal("4", f.txtBNr.Text)
+            f.txtBNr.Text = "A123456789012"
+            f.cmdNext.PerformClick()
+            Assert.Equal("1", f.txtBNr.Text)
         End Using
     End Sub
 
