@@ -393,9 +393,8 @@ Partial Public Class fMibiKat
 	''' <summary>
 	''' MabText: sMAB holds one field per line, each line starting with a four-character tag.
 	''' Returns the text after the tag up to the next line feed. Returns "" when the tag is missing,
-	''' when the field is the last line with no trailing vbLf, or when it has fewer than two
-	''' characters of text. Tags match case-insensitively, and the first occurrence anywhere in sMAB
-	''' is taken.
+	''' when the field is the last line with no trailing vbLf, or when it has no text. Tags match
+	''' case-insensitively, and the first occurrence anywhere in sMAB is taken.
 	''' </summary>
 	Private Function MabText(ByRef sMAB As String, ByRef sM As String) As String
 		'---sucht Abschnitt In MAB und liefert Text des Abschnitts
@@ -417,7 +416,7 @@ Partial Public Class fMibiKat
 			iApos = InStr(iSM, sMAB, sNL)
 			' Example: sMAB = "100 Ludlum" & vbLf gives iSM = 2 and iApos = 11, so Mid(sMAB, 5, 6)
 			' = "Ludlum".
-			If (iSM > 1) And (iApos - iSM > 4) Then MabText = Mid(sMAB, iSM + 3, iApos - iSM - 3)
+			If (iSM > 1) And (iApos - iSM > 3) Then MabText = Mid(sMAB, iSM + 3, iApos - iSM - 3)
 		End If
 	End Function
 

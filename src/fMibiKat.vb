@@ -190,7 +190,7 @@ Partial Public Class fMibiKat
         Dim iPos1 As Integer = 0
         txtIsbn.BackColor = cMED
         ' The ISBN is normalised by ISBNnr2 before it is used. An empty result stops the search.
-        sIsbn = ISBNnr2(txtIsbn.Text) : txtIsbn.Text = sIsbn : bKey = False
+        sIsbn = ISBNnr2(txtIsbn.Text) : txtIsbn.Text = sIsbn
         If sIsbn = "" Then
             MsgBox("Es wurder keine EAN/ISBN Nummer angegeben!" & vbCrLf &
                    "Die Internetsuche wird abgebrochen.", vbExclamation, "Internetsuche")
@@ -220,7 +220,7 @@ Partial Public Class fMibiKat
         ' text goes through HTML2Umlaut before Mab2Buch fills the form fields.
         sUrl = HoleWebText(sSrcB & MedID)
         sUrl = HTML2Umlaut(sUrl)
-        Mab2Buch(sUrl)
+        Mab2Buch(sUrl) : bKey = True
     End Sub
     Private Sub cmdVA_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdVA.Click
         ' Builds the author line from up to three authors, joined as "A; B; C". An empty second or

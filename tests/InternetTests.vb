@@ -40,6 +40,9 @@ Public Class InternetTests
                           f.txtTitel2.Text, f.txtVerf.Text, f.txtReihe.Text, f.txtBand.Text, f.txtAufl.Text, f.lstVerlag.Text, f.txtEJahr.Text,
                           f.txtUmfang.Text, f.txtBem.Text, f.txtBeilag.Text, f.txtSchlW.Text})
             Assert.Equal("9783770775514", f.txtIsbn.Text)
+            k.Antworten.Enqueue(DialogResult.No)
+            f.cmdRetM.PerformClick()
+            Assert.StartsWith("Offenene Mediendaten: ", k.Meldungen.Single())
         End Using
     End Sub
 
@@ -65,7 +68,7 @@ Public Class InternetTests
             Assert.Equal("Ludlum", Rufe(f, "MabText", sMab, "100"))
             Assert.Equal("Robert", Rufe(f, "MabText", sMab, "100B"))
             Assert.Equal("12", Rufe(f, "MabText", sMab, "455"))
-            Assert.Equal("", Rufe(f, "MabText", sMab, "331"))
+            Assert.Equal("X", Rufe(f, "MabText", sMab, "331"))
             Assert.Equal("", Rufe(f, "MabText", sMab, "335"))
             Assert.Equal("", Rufe(f, "MabText", sMab, "104"))
             Assert.Equal("Ludlum", Rufe(f, "MabText", "100 Ludlum" & vbLf & "100 Clancy" & vbLf, "100"))
