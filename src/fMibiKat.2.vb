@@ -139,6 +139,7 @@ Partial Public Class fMibiKat
         'MedienArt ermitteln
         sMedA = Trim(lstMedArt.Text)
 
+        lstSys.BeginUpdate()
         lstSys.Items.Clear()
         sX = " WHERE MART=?;"
         sSql = "SELECT SYS,SYSBEM,MART FROM tSys" & sX

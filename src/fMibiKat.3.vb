@@ -245,8 +245,8 @@ Partial Public Class fMibiKat
 	''' returns "---", so callers can test for that value.
 	''' </summary>
 	Private Function HoleWebText(ByVal sUrl As String) As String
-		Dim sStrom As IO.Stream
-		Dim sWSchreiber As IO.StreamReader
+		Dim sStrom As IO.Stream = Nothing
+		Dim sWSchreiber As IO.StreamReader = Nothing
 		Dim sWebText As String = "---"
 
 		Try
@@ -257,9 +257,6 @@ Partial Public Class fMibiKat
 			' in the response header is not consulted.
 			sWSchreiber = New IO.StreamReader(sStrom)
 			sWebText = sWSchreiber.ReadToEnd
-			sWSchreiber.Close()
-			sStrom.Close()
-			sStrom = Nothing
 
 		Catch ex As Exception
 			MsgBox("Verbindungsfehler zur Webseite biblio.at!" & vbNewLine & ex.Message,
@@ -267,6 +264,9 @@ Partial Public Class fMibiKat
 			sWebText = "---"
 
 		Finally
+			' Reader and stream are closed whether the reading ended or failed.
+			If Not sWSchreiber Is Nothing Then sWSchreiber.Close()
+			If Not sStrom Is Nothing Then sStrom.Close()
 			HoleWebText = sWebText
 		End Try
 	End Function
