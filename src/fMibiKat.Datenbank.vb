@@ -343,8 +343,8 @@ Partial Public Class fMibiKat
     Private Sub KonfigurationsPfadOk()
         Dim sPfad As String
 
-        sPfad = My.Application.Info.DirectoryPath & "\Konf\"
-        sCfgFil = sPfad & "\MibiKat.cfg"
+        sPfad = My.Application.Info.DirectoryPath & "\" & CFGPF
+        sCfgFil = sPfad & "\" & CFGFIL
         Try
             If Not System.IO.Directory.Exists(sPfad) Then
                 My.Computer.FileSystem.CreateDirectory(sPfad)
@@ -456,7 +456,7 @@ Partial Public Class fMibiKat
                     With fd
                         .Title = "Auswahl der MkroBibN Datenbank"
                         .InitialDirectory = My.Application.Info.DirectoryPath
-                        .Filter = "MikroBib-Datenbank| *.mdb;*.accdb"
+                        .Filter = DBFLT
                         .CheckFileExists = True
                         .CheckPathExists = True
                         .ShowDialog()
@@ -479,8 +479,8 @@ Partial Public Class fMibiKat
                     fFil = My.Computer.FileSystem.GetFileInfo(sFil)
                     sName = fFil.Name
 
-                    If Not (sName = "MikroBibN.accdb" Or
-                            sName = "MikroBibN.mdb") Then
+                    If Not (sName = DBNAMEn Or
+                            sName = DBNAMEa) Then
                         If MsgBox("Der Datenbankname ist keine" &
                                   " MikroBibN Datenbank!" &
                                   vbNewLine &
@@ -519,9 +519,9 @@ Partial Public Class fMibiKat
         ' The provider depends only on the file extension: .accdb needs the ACE provider, .mdb the
         ' Jet provider.
         If (extension = ".accdb") Then
-            sDbTyp = "Microsoft.ACE.OLEDB.12.0"
+            sDbTyp = DBTYPn
         ElseIf (extension = ".mdb") Then
-            sDbTyp = "Microsoft.Jet.OLEDB.4.0"
+            sDbTyp = DBTYPa
         Else
             sDbTyp = "???"
         End If
@@ -551,7 +551,7 @@ Partial Public Class fMibiKat
             Using oleCmd As New OleDbCommand(sSql, cnDB)
                 sBez = CStr(oleCmd.ExecuteScalar)
             End Using
-            If sBez <> "++MikroBibNet++" Then
+            If sBez <> DBBEZ Then
                 MsgBox("Die Datenbank" & sDbFil &
                    vbNewLine & "ist keine gültige MikroBibN-Datenbank!" &
                    vbNewLine & "Das Programm wid beendet!",

@@ -38,7 +38,7 @@ Partial Public Class fMibiKat
     Private Sub fMibiKat_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         CenterToScreen()
         SetGlobals()
-        Text = "Katalogisieren für MikroBibN  (Version V 1.0.1 vom 22.3.2021)"
+        Text = "Katalogisieren für MikroBibN  (Version " & VERSION & " vom " & VDATUM & ")"
         sA1W = ""
         sA2W = ""
         sA3W = ""
