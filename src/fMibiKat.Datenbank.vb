@@ -1,7 +1,6 @@
 Option Explicit On
 
 Imports System.Data.OleDb
-Imports System.Text.StringBuilder
 
 Partial Public Class fMibiKat
     Inherits Form
@@ -92,7 +91,7 @@ Partial Public Class fMibiKat
         Finally
             ' The command is disposed even when reading throws. EndUpdate below is reached only on
             ' success.
-            If Not oleCmd1 Is Nothing Then CType(oleCmd1, IDisposable).Dispose()
+            If Not oleCmd1 Is Nothing Then oleCmd1.Dispose()
         End Try
         lstAutor.EndUpdate()
         lstAutor2.EndUpdate()
@@ -570,7 +569,6 @@ Partial Public Class fMibiKat
     ''' <param name="sBNr">Mediennummer als String</param>
     ''' <returns>DataView der Nummern bei Bedarf</returns>
     Private Function HoleNummern(ByVal sBNr As String) As DataView
-        Dim k As New DataView
         'Datenumsatzweg Datenbank-->Datenquelle-->Datenanwendung
 
         Dim sSql As String
@@ -600,8 +598,7 @@ Partial Public Class fMibiKat
             daDB.Fill(tb)
         End Try
 
-        k = New DataView(dsDB.Tables("tNr"))
-        Return k
+        Return New DataView(dsDB.Tables("tNr"))
     End Function
 
 
@@ -611,7 +608,7 @@ Partial Public Class fMibiKat
     Private Sub MediumNeuAnlegen()
 
         Dim sX, sVerlag, sVerlOrt As String
-        Dim iKla, iKli As Integer
+        Dim iKla As Integer
         Dim sSql As New Text.StringBuilder(1000)
 
         sVerlag = ""
@@ -849,8 +846,7 @@ Partial Public Class fMibiKat
         ' The ISBN is normalised with ISBNnr2 when the field is left, so the user sees the stored
         ' form at once.
         If Trim(txtIsbn.Text) <> "" Then
-            Dim sIsbn As String = ISBNnr2(txtIsbn.Text)
-            txtIsbn.Text = sIsbn
+            txtIsbn.Text = ISBNnr2(txtIsbn.Text)
         End If
     End Sub
     Private Sub lstSys_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstSys.SelectedIndexChanged

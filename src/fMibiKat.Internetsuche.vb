@@ -252,7 +252,7 @@ Partial Public Class fMibiKat
 		Try
 			'Lies(Download) die gesamte Web-Seite und füge Sie an cWebText an
 			' Request auf Webseite erstellen und absetzen...
-			sStrom = DirectCast(DirectCast(Net.WebRequest.Create(sUrl), Net.HttpWebRequest).GetResponse(), Net.HttpWebResponse).GetResponseStream()
+			sStrom = Net.WebRequest.Create(sUrl).GetResponse().GetResponseStream()
 			' StreamReader decodes as UTF-8 unless a byte order mark says otherwise; the charset
 			' in the response header is not consulted.
 			sWSchreiber = New IO.StreamReader(sStrom)
@@ -279,10 +279,8 @@ Partial Public Class fMibiKat
 	Private Function HTML2Umlaut(ByVal sHtml As String) As String
 		' &amp; is decoded before the named entities, so "&amp;auml;" ends up as "ä", not
 		' "&auml;".
-		Dim sHT As String = ""
-
 		'"¬"
-		sHT = sHtml _
+		Return sHtml _
 			.Replace("¬", "").Replace("&not;", "") _
 			.Replace("&amp;", "&") _
 			.Replace("&Auml;", "Ä") _
@@ -310,8 +308,6 @@ Partial Public Class fMibiKat
 			.Replace("&quot;", Chr(34)) _
 			.Replace("&bdquo;", Chr(34)) _
 			.Replace("&hellip;", "...")
-
-		Return sHT
 	End Function
 
 	''' <summary>
@@ -321,11 +317,10 @@ Partial Public Class fMibiKat
 	''' </summary>
 	Private Sub Mab2Buch(ByVal sMAB As String)
 		Dim sA1, sA2 As String
-		Dim sP As String
 		Dim sTit As String
 
-		sP = "100" : sA1 = Trim(MabText(sMAB, sP))
-		sP = "100b" : sA2 = MabText(sMAB, sP)
+		sA1 = Trim(MabText(sMAB, "100"))
+		sA2 = MabText(sMAB, "100b")
 		' When field 100 is empty, field 100b goes into the author box instead and the person box
 		' is cleared.
 		If sA1 <> "" Then
@@ -406,7 +401,7 @@ Partial Public Class fMibiKat
 
 		MabText = ""
 		' sM is ByRef, so a three-character tag like "100" is padded to "100 " in the caller's
-		' variable too, as happens with sP in Mab2Buch.
+		' variable too.
 		If sM.Length < 4 Then sM = sM & " "
 		sNL = vbLf : iApos = 0
 		' The leading vbLf shifts every position by one. A tag at the very start of sMAB gives iSM

@@ -82,7 +82,6 @@ Partial Public Class fMibiKat
         Dim res0 As Boolean = buttonRect.Contains(pt)
         Dim res1 As Boolean = buttonRect1.Contains(pt1)
         If (res0 Or res1) Then Exit Sub
-        Dim testEv As New Object()
         Dim sSQL As String = "" : Dim sNr As String = BarCode(txtBNr, 13).ToString() : Dim sTit As String = ""
         ' Checks whether the typed medium number is already used in tBuch. A count below 1 means
         ' the number is free.
@@ -95,7 +94,7 @@ Partial Public Class fMibiKat
             If iAnz < 1 Then
                 ' A free number is passed to cmdNext_Click as its start value. The CancelEventArgs
                 ' is passed through as its EventArgs.
-                cmdNext_Click(testEv, e)
+                cmdNext_Click(sender, e)
             Else
                 sTit = "Die Mediennummer wird schon verwendet!" & vbCrLf &
                        "Bitte geben Sie eine andere Mediennummer ein."

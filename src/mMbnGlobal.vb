@@ -128,7 +128,7 @@ Module mMbnGlobal
     '***************************************************************************************
     Public Function BarCode(ByRef txtBC As TextBox, nLBc As Integer) As Integer
 
-        Dim sBC As String, i As Integer, nBC As Integer, nL As Integer, iLen As Integer, sT As String
+        Dim sBC As String, nBC As Integer, nL As Integer, iLen As Integer, sT As String
 
         sBC = Trim(txtBC.Text) : BarCode = -1
         sT = "" : iLen = Len(sBC)
@@ -182,24 +182,20 @@ Module mMbnGlobal
     '***************************************************************************************
     Public Function DbDatum(ByVal dDat As Date) As String
 
-        Dim sDat As String, m As String, d As String, y As String
+        Dim m As String, d As String, y As String
 
         d = dDat.Day.ToString : m = dDat.Month.ToString : y = dDat.Year.ToString
         ' This is a Jet/Access date literal, month first and without leading zeros, whatever the
         ' locale. The time part is dropped.
-        sDat = "#" & m & "/" & d & "/" & y & "#"
-
-        Return sDat
+        Return "#" & m & "/" & d & "/" & y & "#"
 
     End Function
 
     Public Function DbDatum(ByVal sDat As String) As String
 
-        Dim sDatum As String
         ' CDate parses the string in the current culture and throws if it cannot be read as a
         ' date.
-        sDatum = DbDatum(CDate(sDat))
-        Return sDatum
+        Return DbDatum(CDate(sDat))
 
     End Function
 
