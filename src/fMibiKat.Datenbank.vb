@@ -383,33 +383,31 @@ Partial Public Class fMibiKat
     Private Function GetConfigFile() As Boolean
         Dim bStat As Boolean = False
         Dim reader As System.IO.StreamReader
-        Dim tmp As String, tdb As String
-        tmp = sCfgFil
+        Dim sZeile As String, sWert As String
         Dim iPos, ix As Integer
         Try
             reader = New System.IO.StreamReader(sCfgFil)
             ix = 0
             While Not reader.EndOfStream
-                tmp = reader.ReadLine
-                tdb = "C:\"
+                sZeile = reader.ReadLine
                 'Zeilen ignorieren, die mit "*" beginnen
-                If tmp.StartsWith("*") Then
+                If sZeile.StartsWith("*") Then
                     Continue While
                 End If
-                iPos = InStr(1, tmp, "=", CompareMethod.Text)
+                iPos = InStr(1, sZeile, "=", CompareMethod.Text)
                 If iPos > 1 Then
                     Dim sKey As String = _
-                               Trim(tmp.Substring(0, iPos - 1))
-                    tdb = Trim(Mid(tmp, iPos + 1, 255))
+                               Trim(sZeile.Substring(0, iPos - 1))
+                    sWert = Trim(Mid(sZeile, iPos + 1, 255))
                     ' If a key appears more than once, the last value wins. A value stays unchanged
                     ' when its key is missing.
                     If sKey = "Datenbank" Then
-                        sDbFil = tdb
+                        sDbFil = sWert
                         ix += 1
                     ElseIf sKey = "InternetSuche" Then
-                        sSrcH = tdb
+                        sSrcH = sWert
                     ElseIf sKey = "InternetMedium" Then
-                        sSrcB = tdb
+                        sSrcB = sWert
                     End If
                 End If
             End While

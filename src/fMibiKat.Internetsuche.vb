@@ -10,8 +10,7 @@ Partial Public Class fMibiKat
 	' ======Reihe
 	Private Sub txtReihe_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtReihe.Enter
 		' Each field turns cMEDA while focused and back to cMED on Leave; a new field needs both
-		' handlers or its highlight stays. txtReihe has no KeyDown handler, so Enter there does
-		' not move focus.
+		' handlers or its highlight stays.
 		txtReihe.BackColor = mMbnFarbe.cMEDA
 	End Sub
 	Private Sub txtReihe_Leave(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtReihe.Leave
@@ -103,7 +102,7 @@ Partial Public Class fMibiKat
 
 	' ======Pers2===
 	Private Sub txtPers2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPers2.KeyDown
-		If e.KeyCode = Keys.Enter Then txtpers3.Select()
+		If e.KeyCode = Keys.Enter Then txtPers3.Select()
 		bKey = True
 	End Sub
 	Private Sub txtPers2_Enter(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles txtPers2.Enter
@@ -246,17 +245,17 @@ Partial Public Class fMibiKat
 	''' </summary>
 	Private Function HoleWebText(ByVal sUrl As String) As String
 		Dim sStrom As IO.Stream = Nothing
-		Dim sWSchreiber As IO.StreamReader = Nothing
+		Dim sWLeser As IO.StreamReader = Nothing
 		Dim sWebText As String = "---"
 
 		Try
-			'Lies(Download) die gesamte Web-Seite und füge Sie an cWebText an
+			'Lies(Download) die gesamte Web-Seite und füge Sie an sWebText an
 			' Request auf Webseite erstellen und absetzen...
 			sStrom = Net.WebRequest.Create(sUrl).GetResponse().GetResponseStream()
 			' StreamReader decodes as UTF-8 unless a byte order mark says otherwise; the charset
 			' in the response header is not consulted.
-			sWSchreiber = New IO.StreamReader(sStrom)
-			sWebText = sWSchreiber.ReadToEnd
+			sWLeser = New IO.StreamReader(sStrom)
+			sWebText = sWLeser.ReadToEnd
 
 		Catch ex As Exception
 			MsgBox("Verbindungsfehler zur Webseite biblio.at!" & vbNewLine & ex.Message,
@@ -265,7 +264,7 @@ Partial Public Class fMibiKat
 
 		Finally
 			' Reader and stream are closed whether the reading ended or failed.
-			If Not sWSchreiber Is Nothing Then sWSchreiber.Close()
+			If Not sWLeser Is Nothing Then sWLeser.Close()
 			If Not sStrom Is Nothing Then sStrom.Close()
 			HoleWebText = sWebText
 		End Try

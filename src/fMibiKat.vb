@@ -88,8 +88,8 @@ Partial Public Class fMibiKat
         sSQL = "SELECT Count(SYS) AS Anz FROM tBuch WHERE BUCHNR=" & sNr & ";"
         Try
             Dim iAnz As Integer = 0
-            Using cmA1 As New OleDbCommand(sSQL, cnDB)
-                iAnz = CInt(cmA1.ExecuteScalar)
+            Using oleCmd As New OleDbCommand(sSQL, cnDB)
+                iAnz = CInt(oleCmd.ExecuteScalar)
             End Using
             If iAnz < 1 Then
                 ' A free number is passed to cmdNext_Click as its start value. The CancelEventArgs
@@ -184,7 +184,7 @@ Partial Public Class fMibiKat
     End Sub
     Private Sub cmdINet_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdINet.Click
         Dim sIsbn As String = ""
-        Dim sUrl As String = ""
+        Dim sWebText As String = ""
         Dim iPos0 As Integer = 0
         Dim iPos1 As Integer = 0
         txtIsbn.BackColor = cMED
@@ -195,18 +195,18 @@ Partial Public Class fMibiKat
                    "Die Internetsuche wird abgebrochen.", vbExclamation, "Internetsuche")
             Exit Sub
         End If
-        sUrl = HoleWebText(sSrcH & sIsbn)
+        sWebText = HoleWebText(sSrcH & sIsbn)
         ' "---" marks a failed fetch, so the lookup stops without a message.
-        If sUrl = "---" Then Exit Sub
+        If sWebText = "---" Then Exit Sub
         ' InStr is 1-based and the marker id="medium- is 11 characters long, so adding 10 gives
         ' the 0-based index of the first character after it. Example: a marker found at 7000 gives
         ' iPos0 = 7010. The search starts at character 6000, so a marker before that point is not
         ' found.
-        iPos0 = InStr(6000, sUrl, "id=""medium-", CompareMethod.Text) + 10
+        iPos0 = InStr(6000, sWebText, "id=""medium-", CompareMethod.Text) + 10
         ' Subtracting 1 turns the 1-based position of the closing quote into its 0-based index, so
         ' Substring takes exactly the text between the marker and that quote.
-        iPos1 = InStr(iPos0 + 1, sUrl, """>", CompareMethod.Text) - 1
-        Dim MedID As String = sUrl.Substring(iPos0, iPos1 - iPos0)
+        iPos1 = InStr(iPos0 + 1, sWebText, """>", CompareMethod.Text) - 1
+        Dim MedID As String = sWebText.Substring(iPos0, iPos1 - iPos0)
         ' Only a numeric medium id counts as a hit. Any other text between the markers is reported
         ' as "no match" and the second request is skipped.
         Try
@@ -217,9 +217,9 @@ Partial Public Class fMibiKat
         End Try
         ' The second request fetches the record for the medium id found on the search page. Its
         ' text goes through HTML2Umlaut before Mab2Buch fills the form fields.
-        sUrl = HoleWebText(sSrcB & MedID)
-        sUrl = HTML2Umlaut(sUrl)
-        Mab2Buch(sUrl) : bKey = True
+        sWebText = HoleWebText(sSrcB & MedID)
+        sWebText = HTML2Umlaut(sWebText)
+        Mab2Buch(sWebText) : bKey = True
     End Sub
     Private Sub cmdVA_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdVA.Click
         ' Builds the author line from up to three authors, joined as "A; B; C". An empty second or
