@@ -336,9 +336,6 @@ Partial Public Class fMibiKat
 
     ''' <summary>Erzeugt, falls nötig, Pfad zur Konfigurationsdatei 
     ''' </summary>
-    <System.Runtime.CompilerServices.MethodImpl(
-        System.Runtime.CompilerServices.MethodImplOptions.NoInlining Or
-        System.Runtime.CompilerServices.MethodImplOptions.NoOptimization)>
     Private Sub KonfigurationsPfadOk()
         Dim sPfad As String
 
